@@ -17,7 +17,7 @@ Namespace Report
         Private _isHikaePrint As Boolean
         ''' <summary>テスト印刷(一頁しか印刷しない)場合はTrue</summary>
         Private _isTestPrint As Boolean
-        Private _Customer As WebService.Customer
+        Private _Customer As WsCustomer.Customer
         ''' <summary>
         ''' Row index into Hed, handed to the dialog as its starting position.
         ''' </summary>
@@ -88,11 +88,11 @@ Namespace Report
         ''' <summary>宛先の情報</summary>
         ''' <value>宛先の情報</value>
         ''' <returns>宛先の情報</returns>
-        Public Property Customer() As WebService.Customer
+        Public Property Customer() As WsCustomer.Customer
             Get
                 Return Me._Customer
             End Get
-            Set(ByVal value As WebService.Customer)
+            Set(ByVal value As WsCustomer.Customer)
                 Me._Customer = value
             End Set
         End Property

@@ -7,7 +7,7 @@ Namespace Report
 
         Private _args() As Object
 
-        Public Sub PrintJogaiList(ByVal customer As WebService.Customer, _
+        Public Sub PrintJogaiList(ByVal customer As WsCustomer.Customer, _
                                   ByVal dsNotPrn As LibCommon.Report.DsReport, _
                                   ByVal rptSetting As LibCommon.ReportSetting)
             ' OutputClick passes only OutputEventArgs, so the data reaches Output through this

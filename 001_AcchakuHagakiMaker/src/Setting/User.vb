@@ -1,4 +1,4 @@
-Imports AcchakuHagakiMaker.WebService
+Imports AcchakuHagakiMaker.WsCustomer
 Imports LibCommon
 Imports LibCommon.HagakiDesign
 Imports LibCommon.Report

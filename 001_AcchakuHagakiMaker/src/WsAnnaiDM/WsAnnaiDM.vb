@@ -196,4 +196,8 @@ Namespace WsAnnaiDM
         End Property
     End Class
 
+    Public Delegate Sub GetAnnaiCompletedEventHandler(ByVal sender As Object, ByVal e As GetAnnaiCompletedEventArgs)
+
+    Public Delegate Sub GetAnnaiLinkCompletedEventHandler(ByVal sender As Object, ByVal e As GetAnnaiLinkCompletedEventArgs)
+
 End Namespace

@@ -316,4 +316,12 @@ Namespace WsCommercial
             End Get
         End Property
     End Class
+    Public Delegate Sub GetCommercialIndexCompletedEventHandler(ByVal sender As Object, ByVal e As GetCommercialIndexCompletedEventArgs)
+
+    Public Delegate Sub IsExistsCompletedEventHandler(ByVal sender As Object, ByVal e As IsExistsCompletedEventArgs)
+
+    Public Delegate Sub GetUrlCompletedEventHandler(ByVal sender As Object, ByVal e As GetUrlCompletedEventArgs)
+
+    Public Delegate Sub GetImageCompletedEventHandler(ByVal sender As Object, ByVal e As GetImageCompletedEventArgs)
+
 End Namespace

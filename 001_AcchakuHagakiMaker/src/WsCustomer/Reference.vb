@@ -350,4 +350,10 @@ Namespace WsCustomer
             End Get
         End Property
     End Class
+    Public Delegate Sub GetCustomerByUserIdCompletedEventHandler(ByVal sender As Object, ByVal e As GetCustomerByUserIdCompletedEventArgs)
+
+    Public Delegate Sub GetCustomerByCustomerIdCompletedEventHandler(ByVal sender As Object, ByVal e As GetCustomerByCustomerIdCompletedEventArgs)
+
+    Public Delegate Sub DecrimentPrnSuuCompletedEventHandler(ByVal sender As Object, ByVal e As DecrimentPrnSuuCompletedEventArgs)
+
 End Namespace

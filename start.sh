@@ -1,0 +1,11 @@
+#!/usr/bin/env bash
+# Builds the program if needed and starts it under Mono with the stand-in printer, on a virtual
+# display where there is none.
+set -euo pipefail
+cd "$(dirname "$0")"
+exe=001_AcchakuHagakiMaker/src/bin/Debug/AcchakuHagakiMaker.exe
+[ -f "$exe" ] || dotnet build AcchakuHagakiMaker.sln -nologo -v q
+source stubs/printer/start.sh >/dev/null
+export MONO_IOMAP=all
+if [ -z "${DISPLAY:-}" ]; then exec xvfb-run -a -s "-screen 0 1280x1024x24" mono "$exe" "$@"; fi
+exec mono "$exe" "$@"
