@@ -107,7 +107,8 @@ Namespace DataDynamics.ActiveReports.Document
                                                           e.PageSettings.Landscape = Pages(index).Width > Pages(index).Height
                                                       End Sub
                     AddHandler doc.PrintPage, Sub(sender As Object, e As PrintPageEventArgs)
-                                                  e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY)
+                                                  e.Graphics.PageUnit = GraphicsUnit.Inch
+                                                  e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX / 100, -e.PageSettings.HardMarginY / 100)
                                                   Pages(index).Draw(e.Graphics)
                                                   index += 1
                                                   e.HasMorePages = index < Pages.Count

@@ -18,7 +18,7 @@ Namespace DataDynamics.ActiveReports
     End Class
 
     ''' <summary>Text in a box, styled by the CSS subset the designers write.</summary>
-    Friend Class TextItem
+    Public Class TextItem
         Inherits PageItem
 
         Private ReadOnly _text As String
@@ -81,7 +81,12 @@ Namespace DataDynamics.ActiveReports
                     Case "bottom" : format.LineAlignment = StringAlignment.Far
                     Case Else : format.LineAlignment = StringAlignment.Near
                 End Select
-                g.DrawString(_text, font, brush, _bounds, format)
+                ' libgdiplus draws no text at an inch page unit, so text is placed in pixels.
+                Dim state As Drawing2D.GraphicsState = g.Save()
+                Dim dpiX As Single = g.DpiX, dpiY As Single = g.DpiY
+                g.PageUnit = GraphicsUnit.Pixel
+                g.DrawString(_text, font, brush, New RectangleF(_bounds.X * dpiX, _bounds.Y * dpiY, _bounds.Width * dpiX, _bounds.Height * dpiY), format)
+                g.Restore(state)
             End Using
         End Sub
 

@@ -1,0 +1,25 @@
+Imports LibCommon
+Imports LibCommon.Report
+Imports DataDynamics.ActiveReports.Document
+
+Public Class ReportTests
+
+    Private Shared Function PageTexts(ByVal page As Page) As String
+        Return String.Join("|", page.Items.OfType(Of DataDynamics.ActiveReports.TextItem).Select(Function(t) t.Text))
+    End Function
+
+    <Fact>
+    Public Sub CardReportPrintsTheRowOfItsKeyNo()
+        Dim ds As DsReport = DsReport.CreateDumyData(2)
+        ds.Tok(1).TokNm1 = "見本工業"
+        Dim setting As New ReportSetting With {.JishaKbn = Constant.JishaKbn.Text, .UsrNm1 = "差出人商店", .KitteWakuKbn = Constant.KitteWakuKbn.Waku}
+        Dim rpt As New LibReport.RptAtenaA6Tate With {.ReportData = ds, .HedKeyNo = ds.Hed(1).KeyNo, .ReportSetting = setting}
+        rpt.Run()
+        Assert.Equal(1, rpt.Document.Pages.Count)
+        Dim texts As String = PageTexts(rpt.Document.Pages(0))
+        Assert.Contains("見本工業", texts)
+        Assert.Contains("差出人商店", texts)
+        Assert.Contains("1000001", texts)
+    End Sub
+
+End Class
