@@ -12,6 +12,11 @@ Imports AcchakuHagakiMaker.Setting
 Public Class FrmNaviCreateData
 
     Private Sub Form_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+        ' Posted, so that the menu has finished showing this step before the next one opens.
+        Me.BeginInvoke(New MethodInvoker(AddressOf CreateData))
+    End Sub
+
+    Private Sub CreateData()
         Dim menuForm As FrmMenu = CType(Me.ParentForm, FrmMenu)
 
         Cursor.Current = Cursors.WaitCursor

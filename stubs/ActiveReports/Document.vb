@@ -57,6 +57,17 @@ Namespace DataDynamics.ActiveReports.Document
             g.Restore(state)
         End Sub
 
+        ''' <summary>A picture of the page on white at dpi dots per inch.</summary>
+        Public Function ToBitmap(ByVal dpi As Single) As Bitmap
+            Dim bmp As New Bitmap(Math.Max(1, CInt(Width * dpi)), Math.Max(1, CInt(Height * dpi)))
+            bmp.SetResolution(dpi, dpi)
+            Using g As Graphics = Graphics.FromImage(bmp)
+                g.Clear(Color.White)
+                Draw(g)
+            End Using
+            Return bmp
+        End Function
+
         Public Sub Dispose() Implements IDisposable.Dispose
             Items.Clear()
         End Sub
@@ -107,9 +118,17 @@ Namespace DataDynamics.ActiveReports.Document
                                                           e.PageSettings.Landscape = Pages(index).Width > Pages(index).Height
                                                       End Sub
                     AddHandler doc.PrintPage, Sub(sender As Object, e As PrintPageEventArgs)
-                                                  e.Graphics.PageUnit = GraphicsUnit.Inch
-                                                  e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX / 100, -e.PageSettings.HardMarginY / 100)
-                                                  Pages(index).Draw(e.Graphics)
+                                                  ' Drawn as a picture of the page: libgdiplus's printing surface loses drawing done at an inch unit.
+                                                  Dim w As Single = Pages(index).Width, h As Single = Pages(index).Height
+                                                  Using bmp As Bitmap = Pages(index).ToBitmap(200)
+                                                      ' A landscape page on paper the printer keeps upright is turned.
+                                                      If (w > h) <> (e.PageBounds.Width > e.PageBounds.Height) Then
+                                                          bmp.RotateFlip(RotateFlipType.Rotate270FlipNone)
+                                                          Dim t As Single = w : w = h : h = t
+                                                      End If
+                                                      e.Graphics.PageUnit = GraphicsUnit.Inch
+                                                      e.Graphics.DrawImage(bmp, New RectangleF(-e.PageSettings.HardMarginX / 100.0!, -e.PageSettings.HardMarginY / 100.0!, w, h))
+                                                  End Using
                                                   index += 1
                                                   e.HasMorePages = index < Pages.Count
                                               End Sub

@@ -96,13 +96,8 @@ Namespace DataDynamics.ActiveReports.Viewer
             If old IsNot Nothing Then old.Dispose()
             If _document Is Nothing OrElse _document.Pages.Count = 0 Then Return
             Dim page As Document.Page = _document.Pages(Math.Min(Math.Max(ReportViewer.CurrentPage, 0), _document.Pages.Count - 1))
-            Dim dpi As Single = 96 * ReportViewer.Zoom
-            Dim bmp As New Bitmap(Math.Max(1, CInt(page.Width * dpi)), Math.Max(1, CInt(page.Height * dpi)))
-            bmp.SetResolution(dpi, dpi)
+            Dim bmp As Bitmap = page.ToBitmap(96 * ReportViewer.Zoom)
             Using g As Graphics = Graphics.FromImage(bmp)
-                g.Clear(Color.White)
-                page.Draw(g)
-                g.PageUnit = GraphicsUnit.Pixel
                 g.DrawRectangle(Pens.DimGray, 0, 0, bmp.Width - 1, bmp.Height - 1)
             End Using
             _canvas.Image = bmp
