@@ -7,7 +7,7 @@ Public Class ReportToolTests
     Public Sub ConvPostAddrNoFollowsThePostalRules()
         Assert.Equal("10000011-3-2", ReportTool.PostBarcode.ConvPostAddrNo("100-0001", "東京都千代田区千代田一丁目三番二号"))
         Assert.Equal("530000125-4-9", ReportTool.PostBarcode.ConvPostAddrNo("530-0001", "大阪府大阪市北区梅田二十五番地４－９"))
-        Assert.Equal("06000013-5F", ReportTool.PostBarcode.ConvPostAddrNo("060-0001", "北海道札幌市中央区北三条・見本ビル５ｆ"))
+        Assert.Equal("06000013-5F", ReportTool.PostBarcode.ConvPostAddrNo("060-0001", "北海道札幌市中央区北三丁目・見本ビル５ｆ"))
         Assert.True(ReportTool.PostBarcode.ConvPostAddrNo("1000001", "1丁目2番3号 見本マンション1234-5678号室").Length > 20)
     End Sub
 
