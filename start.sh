@@ -7,5 +7,6 @@ exe=001_AcchakuHagakiMaker/src/bin/Debug/AcchakuHagakiMaker.exe
 [ -f "$exe" ] || dotnet build AcchakuHagakiMaker.sln -nologo -v q
 source stubs/printer/start.sh >/dev/null
 export MONO_IOMAP=all
+export FONTCONFIG_FILE="$PWD/stubs/fonts/fonts.conf"
 if [ -z "${DISPLAY:-}" ]; then exec xvfb-run -a -s "-screen 0 1280x1024x24" mono "$exe" "$@"; fi
 exec mono "$exe" "$@"

@@ -4,6 +4,7 @@ set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build AcchakuHagakiMaker.sln -nologo -v q
 source stubs/printer/start.sh >/dev/null
+export FONTCONFIG_FILE="$PWD/stubs/fonts/fonts.conf"
 runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48)
 xvfb=(); [ -n "${DISPLAY:-}" ] || xvfb=(xvfb-run -a)
 out=$("${xvfb[@]}" env MONO_IOMAP=all mono "$runner/xunit.console.exe" tests/AcchakuHagakiMaker.Tests/bin/Debug/AcchakuHagakiMaker.Tests.dll 2>&1) && rc=0 || rc=$?

@@ -203,6 +203,19 @@ Public Class FrmNaviRelation
             ctxRelationItemClear.Items.Add("割付をクリア", My.Resources.clear, AddressOf Me.grdContextMenuItemClear_Clicked)
             ' The clear menu is attached only to the field-name column.
             Me._grd.Columns(FrmNaviRelation.GridCol.SelectFieldName).ContextMenuStrip = ctxRelationItemClear
+            AddHandler Me._grd.CellFormatting, AddressOf Me.grd_CellFormatting
+        End Sub
+
+        ''' <summary>
+        ''' An empty text cell shows its column's NullValue ("&lt;選択&gt;" in the field column).
+        ''' Mono drops NullValue, which leaves an unmapped field no link text to click.
+        ''' </summary>
+        Private Sub grd_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
+            Dim nullValue As Object = Me._grd.Columns(e.ColumnIndex).DefaultCellStyle.NullValue
+            If e.Value Is Nothing AndAlso TypeOf nullValue Is String Then
+                e.Value = nullValue
+                e.FormattingApplied = True
+            End If
         End Sub
 
         ''' <summary>
@@ -307,6 +320,8 @@ Public Class FrmNaviRelation
         'マウスダウン時（コンテキストメニュー用）
         Public Sub grd_CellMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
             Dim cell As DataGridViewCell
+            ' Mono gives the grid no focus on a click, and Ctrl+Delete needs it.
+            Me._grd.Focus()
             ' If the user presses the right mouse button. . .
             If e.Button = Windows.Forms.MouseButtons.Right Then
                 ' If the mouse was clicked over a cell. . .
@@ -318,6 +333,9 @@ Public Class FrmNaviRelation
                     ' menu's clear acts on this row.
                     Me._grd.CurrentCell = cell
                     cell.Selected = True
+                    ' Mono does not open a column's context menu itself.
+                    Dim menu As ContextMenuStrip = cell.GetInheritedContextMenuStrip(e.RowIndex)
+                    If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso menu IsNot Nothing Then menu.Show(Cursor.Position)
                 End If
             End If
         End Sub
