@@ -320,8 +320,6 @@ Public Class FrmNaviRelation
         'マウスダウン時（コンテキストメニュー用）
         Public Sub grd_CellMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
             Dim cell As DataGridViewCell
-            ' Mono gives the grid no focus on a click, and Ctrl+Delete needs it.
-            Me._grd.Focus()
             ' If the user presses the right mouse button. . .
             If e.Button = Windows.Forms.MouseButtons.Right Then
                 ' If the mouse was clicked over a cell. . .

@@ -98,6 +98,16 @@ Public Class CsNumericUpDown
 
     Public Property IsEnterToNextControl As Boolean
 
+    ''' <summary>Mono shows no text in a right-aligned up-down box, so there the text stays left.</summary>
+    Public Shadows Property TextAlign As HorizontalAlignment
+        Get
+            Return MyBase.TextAlign
+        End Get
+        Set(ByVal value As HorizontalAlignment)
+            MyBase.TextAlign = If(Type.GetType("Mono.Runtime") Is Nothing, value, HorizontalAlignment.Left)
+        End Set
+    End Property
+
     Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
         Return ToNextControl(Me, IsEnterToNextControl, keyData) OrElse MyBase.ProcessDialogKey(keyData)
     End Function

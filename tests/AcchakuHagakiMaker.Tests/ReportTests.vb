@@ -22,4 +22,18 @@ Public Class ReportTests
         Assert.Contains("1000001", texts)
     End Sub
 
+    <Fact>
+    Public Sub PrinterSettingsSaveAndLoadAsThePrintDialogDoes()
+        Dim settings As New AcchakuHagakiMaker.Report.CsPrinterSettings With {.PrinterName = "HagakiPrinter", .ReportPaperCd = ReportPaperType.A4Tate2.Cd, .OffsetMargin = New Point(2, -3), .PrintStartIndex = 1, .PrintEndIndex = 4, .PrintKind = AcchakuHagakiMaker.Report.CsPrinterSettings.PrintKindType.Naiyo}
+        Dim ser As New Xml.Serialization.XmlSerializer(GetType(AcchakuHagakiMaker.Report.CsPrinterSettings))
+        Dim xml As New IO.StringWriter
+        ser.Serialize(xml, settings)
+        Dim copy = CType(ser.Deserialize(New IO.StringReader(xml.ToString)), AcchakuHagakiMaker.Report.CsPrinterSettings)
+        Assert.Equal("HagakiPrinter", copy.PrinterName)
+        Assert.Equal(ReportPaperType.A4Tate2.Cd, copy.ReportPaperCd)
+        Assert.Equal(New Point(2, -3), copy.OffsetMargin)
+        Assert.Equal(4, copy.PrintEndIndex)
+        Assert.Equal(AcchakuHagakiMaker.Report.CsPrinterSettings.PrintKindType.Naiyo, copy.PrintKind)
+    End Sub
+
 End Class
