@@ -95,6 +95,10 @@ Namespace Report
                 MyBase.New(name)
             End Sub
 
+            Protected Overrides Function GetRowType() As Type
+                Return GetType(TRow)
+            End Function
+
             Protected Function AddColumn(ByVal name As String, ByVal type As Type) As DataColumn
                 Return Columns.Add(name, type)
             End Function
@@ -146,10 +150,6 @@ Namespace Report
                 Return CType(Rows.Find(keyNo), HedRow)
             End Function
 
-            Protected Overrides Function GetRowType() As Type
-                Return GetType(HedRow)
-            End Function
-
             Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
                 Return New HedRow(builder)
             End Function
@@ -179,10 +179,6 @@ Namespace Report
                 Rows.Add(row)
             End Sub
 
-            Protected Overrides Function GetRowType() As Type
-                Return GetType(TokRow)
-            End Function
-
             Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
                 Return New TokRow(builder)
             End Function
@@ -200,10 +196,6 @@ Namespace Report
             Public Sub New()
                 MyBase.New("Body")
             End Sub
-
-            Protected Overrides Function GetRowType() As Type
-                Return GetType(BodyRow)
-            End Function
 
             Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
                 Return New BodyRow(builder)
