@@ -100,11 +100,11 @@ Public Class FrmLogin
     Private Sub cmdShop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShop.Click
         ' This opens the page in the default browser but sets no DialogResult, so the form stays
         ' open.
-        System.Diagnostics.Process.Start("http://www.postcard-shop.example/shop/html/")
+        LibCommon.Tool.Browser.Open("http://www.postcard-shop.example/shop/html/")
     End Sub
 
     Private Sub cmdNewUser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNewUser.Click
-        System.Diagnostics.Process.Start("http://www.postcard-shop.example/shop/html/entry")
+        LibCommon.Tool.Browser.Open("http://www.postcard-shop.example/shop/html/entry")
     End Sub
 #End Region
 

@@ -78,7 +78,7 @@ Public Class FrmMenu
 
         ' The wait cursor resets on its own when the message loop next runs.
         Cursor.Current = Cursors.WaitCursor
-        System.Diagnostics.Process.Start("http://postcard-shop.example/shop/html/")
+        LibCommon.Tool.Browser.Open("http://postcard-shop.example/shop/html/")
 
     End Sub
 
@@ -90,7 +90,7 @@ Public Class FrmMenu
     Private Sub picHP_HagakiSeikyusho_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picHP_HagakiSeikyusho.Click
 
         Cursor.Current = Cursors.WaitCursor
-        System.Diagnostics.Process.Start("http://postcard-shop.example/")
+        LibCommon.Tool.Browser.Open("http://postcard-shop.example/")
 
     End Sub
 
@@ -102,7 +102,7 @@ Public Class FrmMenu
     Private Sub picHP_AcchakuHagaki_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picHP_AcchakuHagaki.Click
 
         Cursor.Current = Cursors.WaitCursor
-        System.Diagnostics.Process.Start("http://sealed-mail.example/")
+        LibCommon.Tool.Browser.Open("http://sealed-mail.example/")
 
     End Sub
 
