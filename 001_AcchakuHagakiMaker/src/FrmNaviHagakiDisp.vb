@@ -271,6 +271,9 @@ Public Class FrmNaviHagakiDisp
             .EndUpdate()
         End With
 
+        ' Mono lays the page box out at its text box's preferred width, which is 0 there: the box
+        ' keeps the designer's width of 100.
+        txtPage.TextBox.MinimumSize = New Size(100, 0)
 
         Select Case Setting.User.Instance.Layout.DirectionKbn
             Case LibCommon.Constant.DirectionType.AcchakuTate, _

@@ -67,6 +67,9 @@ Public Class FrmSettingImportExport
             MsgBox.ShowInfomation(MsgText.Default.OkImport)
             ' Restart runs Main again, so settings are reloaded and the login is shown again.
             Application.Restart()
+            ' Under Mono the restart ends only this dialog's message loop, and the menu's loop would
+            ' keep the old process running without a window.
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then Environment.Exit(0)
         End If
     End Sub
 #End Region

@@ -8,6 +8,14 @@ End Class
 
 Public Class CsButton
     Inherits Button
+
+    ''' <summary>
+    ''' Mono draws no text in a button whose text area is lower than one line (a 20 px button with
+    ''' bold 9 pt text); there the text area takes in the one pixel that the padding leaves.
+    ''' </summary>
+    Public Sub New()
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then Padding = New Padding(-1)
+    End Sub
 End Class
 
 Public Class CsLabel

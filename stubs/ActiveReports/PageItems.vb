@@ -55,7 +55,11 @@ Namespace DataDynamics.ActiveReports
             Return If(_css.TryGetValue(key, value), value, def)
         End Function
 
-        Private Function CreateFont() As Font
+        ''' <summary>
+        ''' The font at dpi pixels per inch: libgdiplus sizes a font given in points at 96 per inch,
+        ''' whatever the resolution it draws at.
+        ''' </summary>
+        Private Function CreateFont(ByVal dpi As Single) As Font
             Dim size As Single = 10
             Dim m As Match = Regex.Match(Css("font-size", ""), "[\d.]+")
             If m.Success Then size = Single.Parse(m.Value, Globalization.CultureInfo.InvariantCulture)
@@ -65,12 +69,12 @@ Namespace DataDynamics.ActiveReports
             If Css("text-decoration", "").Contains("underline") Then style = style Or FontStyle.Underline
             Dim family As String = Css("font-family", If(_font Is Nothing, "MS UI Gothic", _font.FontFamily.Name))
             If _font IsNot Nothing AndAlso Not _css.ContainsKey("font-size") Then size = _font.SizeInPoints
-            Return New Font(family, size, style, GraphicsUnit.Point)
+            Return New Font(family, size * dpi / 72, style, GraphicsUnit.Pixel)
         End Function
 
         Public Overrides Sub Draw(ByVal g As Graphics)
             If String.IsNullOrEmpty(_text) Then Return
-            Using font As Font = CreateFont(), brush As New SolidBrush(ParseColor(Css("color", "Black"))), format As New StringFormat
+            Using font As Font = CreateFont(g.DpiY), brush As New SolidBrush(ParseColor(Css("color", "Black"))), format As New StringFormat
                 Select Case Css("text-align", _alignment.ToString.ToLowerInvariant)
                     Case "center" : format.Alignment = StringAlignment.Center
                     Case "right" : format.Alignment = StringAlignment.Far
@@ -81,6 +85,11 @@ Namespace DataDynamics.ActiveReports
                     Case "bottom" : format.LineAlignment = StringAlignment.Far
                     Case Else : format.LineAlignment = StringAlignment.Near
                 End Select
+                ' nowrap keeps the text on one line, running past the box's right edge if need be.
+                If Css("white-space", "") = "nowrap" Then
+                    format.FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip
+                    format.Trimming = StringTrimming.None
+                End If
                 ' libgdiplus draws no text at an inch page unit, so text is placed in pixels.
                 Dim state As Drawing2D.GraphicsState = g.Save()
                 Dim dpiX As Single = g.DpiX, dpiY As Single = g.DpiY

@@ -25,8 +25,9 @@ Public Class ReportTests
     <Fact>
     Public Sub PrinterSettingsSaveAndLoadAsThePrintDialogDoes()
         Dim settings As New AcchakuHagakiMaker.Report.CsPrinterSettings With {.PrinterName = "HagakiPrinter", .ReportPaperCd = ReportPaperType.A4Tate2.Cd, .OffsetMargin = New Point(2, -3), .PrintStartIndex = 1, .PrintEndIndex = 4, .PrintKind = AcchakuHagakiMaker.Report.CsPrinterSettings.PrintKindType.Naiyo}
-        Dim ser As New Xml.Serialization.XmlSerializer(GetType(AcchakuHagakiMaker.Report.CsPrinterSettings))
+        Dim ser As Xml.Serialization.XmlSerializer = AcchakuHagakiMaker.Report.CsPrinterSettings.CreateSerializer()
         Dim xml As New IO.StringWriter
+        Dim paperSizes As Integer = settings.PaperSizes.Count, resolutions As Integer = settings.PrinterResolutions.Count
         ser.Serialize(xml, settings)
         Dim copy = CType(ser.Deserialize(New IO.StringReader(xml.ToString)), AcchakuHagakiMaker.Report.CsPrinterSettings)
         Assert.Equal("HagakiPrinter", copy.PrinterName)
@@ -34,6 +35,9 @@ Public Class ReportTests
         Assert.Equal(New Point(2, -3), copy.OffsetMargin)
         Assert.Equal(4, copy.PrintEndIndex)
         Assert.Equal(AcchakuHagakiMaker.Report.CsPrinterSettings.PrintKindType.Naiyo, copy.PrintKind)
+        ' Loaded, the printer's paper sizes and resolutions are there once, as before the save.
+        Assert.Equal(paperSizes, copy.PaperSizes.Count)
+        Assert.Equal(resolutions, copy.PrinterResolutions.Count)
     End Sub
 
 End Class

@@ -1,4 +1,5 @@
 Imports System.Drawing.Printing
+Imports System.Xml.Serialization
 
 Namespace Report
     ''' <summary>
@@ -24,6 +25,20 @@ Namespace Report
         Public Property PrintStartIndex As Integer
         ''' <summary>印刷終了データ（Hed の 0 始まりの位置）</summary>
         Public Property PrintEndIndex As Integer
+
+        ''' <summary>
+        ''' The serializer of Printer.xml and PrinterHagaki.xml. The paper sizes, sources and
+        ''' resolutions are the printer's own and are not saved: loading would add the saved ones to
+        ''' the lists that Mono has already filled from the printer, and the file would grow with
+        ''' each save.
+        ''' </summary>
+        Public Shared Function CreateSerializer() As XmlSerializer
+            Dim ignored As New XmlAttributeOverrides
+            For Each name As String In {"PaperSizes", "PaperSources", "PrinterResolutions"}
+                ignored.Add(GetType(PrinterSettings), name, New XmlAttributes With {.XmlIgnore = True})
+            Next
+            Return New XmlSerializer(GetType(CsPrinterSettings), ignored)
+        End Function
 
         Public Sub New()
             ' Mono starts Duplex at 0, which is no Duplex value and cannot be written to XML.

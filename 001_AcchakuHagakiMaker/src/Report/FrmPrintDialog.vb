@@ -372,7 +372,7 @@ Public Class FrmPrintDialog : Inherits LibControl.CsForm
         End If
         ' FileMode.Create replaces the previous file.
         Using fs As New FileStream(pathXMLFile, FileMode.Create, FileAccess.Write)
-            Dim xs As New XmlSerializer(GetType(CsPrinterSettings))
+            Dim xs As XmlSerializer = CsPrinterSettings.CreateSerializer()
             xs.Serialize(fs, _PrinterSettings)
             fs.Close()
         End Using
@@ -392,7 +392,7 @@ Public Class FrmPrintDialog : Inherits LibControl.CsForm
         End If
         Using fs As New FileStream(pathXMLFile, FileMode.Open, FileAccess.Read)
             Try
-                Dim xs As New XmlSerializer(GetType(CsPrinterSettings))
+                Dim xs As XmlSerializer = CsPrinterSettings.CreateSerializer()
                 Dim o As Object = xs.Deserialize(fs)
                 _PrinterSettings = CType(o, CsPrinterSettings)
             Catch e As InvalidOperationException
