@@ -5,10 +5,10 @@ Imports AcchakuHagakiMaker.Setting
 ' The tests share User.Instance and open forms, so they run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-Public Class SettingsTests
+Friend Module MessageBoxes
 
     ''' <summary>Runs action, closing the message box it shows and returning its text.</summary>
-    Private Shared Function MessageOf(ByVal action As Func(Of Boolean)) As String
+    Friend Function MessageOf(ByVal action As Action) As String
         Dim text As String = Nothing
         Using t As New Timer With {.Interval = 50}
             AddHandler t.Tick, Sub()
@@ -20,10 +20,20 @@ Public Class SettingsTests
                                    Next
                                End Sub
             t.Start()
-            Dim isErr As Boolean = action()
-            ' IsInputErr answers True exactly when it has shown a message.
-            Assert.Equal(text IsNot Nothing, isErr)
+            action()
         End Using
+        Return text
+    End Function
+
+End Module
+
+Public Class SettingsTests
+
+    Private Shared Function MessageOf(ByVal action As Func(Of Boolean)) As String
+        Dim isErr As Boolean
+        Dim text As String = MessageBoxes.MessageOf(Sub() isErr = action())
+        ' IsInputErr answers True exactly when it has shown a message.
+        Assert.Equal(text IsNot Nothing, isErr)
         Return text
     End Function
 
