@@ -9,7 +9,7 @@ runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2
 # The runner runs from the tests' folder, so that Application.StartupPath is where the build puts
 # the ini and HagakiDesign, as beside the program's exe.
 bin=tests/AcchakuHagakiMaker.Tests/bin/Debug
-cp -n "$runner"/* "$bin"/
+cp "$runner"/* "$bin"/
 xvfb=(); [ -n "${DISPLAY:-}" ] || xvfb=(xvfb-run -a)
 out=$("${xvfb[@]}" env MONO_IOMAP=all mono "$bin/xunit.console.exe" "$bin/AcchakuHagakiMaker.Tests.dll" 2>&1) && rc=0 || rc=$?
 echo "$out"
