@@ -197,7 +197,7 @@ Public Class FrmNaviLayout
         Dim bm As New Bitmap(w, h)
         '画像としてはReadOnlyのようだが、なぜかDrawingできる。
         Using g As Graphics = Graphics.FromImage(bm)
-            g.FillRectangle(New SolidBrush(Color.White), 0, 0, w, h)
+            g.FillRectangle(Brushes.White, 0, 0, w, h)
 
             'サムネイルの縮尺
             Dim scaleW As Double = CDbl(w) / CDbl(image.Width)

@@ -396,9 +396,10 @@ Public Class FrmNaviRelation
                     '割付フィールドインデックスが得意先ファイルの列数以上ならエラー，
                     'あるいは-1とは
                     If iTblIdx > _tbl.Columns.Count - 1 OrElse iTblIdx = -1 Then
-                        'フィールドインデックスを-1にし，データと割り付けフィールド名をNothingに
-                        '(通常ここに入る事は無い)
-                        Me._grd(FrmNaviRelation.GridCol.SelectFieldIndex, y).Value = -1
+                        ' The link is cleared to Nothing, as unassigned, so that a required field
+                        ' is asked for again. This happens when a smaller file is read after the
+                        ' links were made.
+                        Me._grd(FrmNaviRelation.GridCol.SelectFieldIndex, y).Value = Nothing
                         Me._grd(FrmNaviRelation.GridCol.SelectFieldName, y).Value = Nothing
                         Me._grd(FrmNaviRelation.GridCol.Data, y).Value = Nothing
                     Else

@@ -77,8 +77,10 @@ Public Class FrmRelationDialog
             If chkTile.Checked = True Then
                 iMaxRow -= 1
             End If
-            ' Stays on the last page, whose count excludes the title row.
+            ' Stays on the last page, whose count excludes the title row, and on the first page
+            ' when there is no data row.
             If _iRowIdx > (iMaxRow - 1) Then _iRowIdx = (iMaxRow - 1)
+            If _iRowIdx < 0 Then _iRowIdx = 0
 
         End If
 

@@ -47,7 +47,7 @@ Partial Public Class RptNaiyoDefA6Tate
         Me.OleObject.SizeMode = DataDynamics.ActiveReports.SizeModes.Stretch
         Me.OleObject.Top = 0!
         Me.OleObject.Visible = False
-        Me.OleObject.Width = 7.874016!
+        Me.OleObject.Width = 3.73622!
         '
         'Picture
         '
@@ -97,7 +97,7 @@ Partial Public Class RptNaiyoDefA6Tate
         Me.PageSettings.Margins.Left = 0.1968504!
         Me.PageSettings.Margins.Right = 0.1968504!
         Me.PageSettings.Margins.Top = 0.1968504!
-        Me.PageSettings.Orientation = DataDynamics.ActiveReports.Document.PageOrientation.Landscape
+        Me.PageSettings.Orientation = DataDynamics.ActiveReports.Document.PageOrientation.Portrait
         Me.PageSettings.PaperHeight = 5.826772!
         Me.PageSettings.PaperKind = System.Drawing.Printing.PaperKind.A6
         Me.PageSettings.PaperWidth = 4.133858!

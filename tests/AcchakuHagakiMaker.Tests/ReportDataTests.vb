@@ -52,6 +52,18 @@ Public Class ReportDataTests
     End Sub
 
     <Fact>
+    Public Sub MappingStepAsksAgainForALinkPastTheLastColumnOfANewFile()
+        Dim user As User = LoadFile(ReadSystemType.Yayoi, "T1,見本" & vbCrLf)
+        ' Linked while a wider file was read.
+        user.RelationTok.TokNm1.SelectField = 5
+        Using frm As New FrmNaviRelation
+            frm.Show()
+            Dim cmdNext As Object = frm.Controls.Find("cmdNext", True)(0)
+            Assert.Equal("得意先名１の関連付けを行って下さい。", MessageBoxes.MessageOf(Sub() GetType(FrmNaviRelation).GetMethod("IsInputErr", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {cmdNext})))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CopyPrintDataAndCopyDataKeepKeysAndChildren()
         Dim ds As DsReport = DsReport.CreateDumyData(3)
         ds.Hed(1).IsPrint = False
@@ -89,6 +101,11 @@ Public Class ReportDataTests
             Assert.Equal("差出人", copy.ReportSetting.UsrNm1)
             Assert.True(copy.ReportSetting.KitteWakuKbn = Constant.KitteWakuKbn.Kouno)
         End Using
+        ' A code written as an empty element reads as 0, and the rest of the file is still read.
+        Dim xml As String = Text.RegularExpressions.Regex.Replace(File.ReadAllText(User.XMLPATH), "<KitteWakuKbn>\d+</KitteWakuKbn>", "<KitteWakuKbn />")
+        Dim emptyCode As User = CType(ser.Deserialize(New StringReader(xml)), User)
+        Assert.Equal(0, emptyCode.ReportSetting.KitteWakuKbn.Cd)
+        Assert.Equal(4, emptyCode.RelationTok.TokAddr1.SelectField)
     End Sub
 
 End Class

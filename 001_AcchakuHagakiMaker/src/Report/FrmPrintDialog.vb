@@ -281,9 +281,12 @@ Public Class FrmPrintDialog : Inherits LibControl.CsForm
             _PrinterSettings.DefaultPageSettings.PaperSize = GetPaperSize(rptFormatSettings)
             _PrinterSettings.DefaultPageSettings.Landscape = rptFormatSettings.Landscape
         End If
-        ' Only Both sets Duplex; other kinds leave it as loaded.
+        ' Only Both prints on both sides; the other postcard kinds print one side. Outside postcard
+        ' mode Duplex stays as loaded.
         If rdoPrnKind_Both.Checked Then
             _PrinterSettings.Duplex = Duplex.Vertical
+        ElseIf _isHagaki Then
+            _PrinterSettings.Duplex = Duplex.Simplex
         End If
 
         '印刷範囲

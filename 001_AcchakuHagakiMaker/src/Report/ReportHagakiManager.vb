@@ -130,7 +130,8 @@ Namespace Report
 
         ''' <summary>
         ''' Each entry of PaperKbn is a paper code, e.g. "1,3" offers two paper types. An empty or
-        ''' non-numeric entry makes CInt throw. Returns False when the dialog is cancelled.
+        ''' non-numeric entry makes CInt throw. Returns False when the dialog is cancelled, True after
+        ''' an output.
         ''' </summary>
         Public Function Print(ByVal layout As LibCommon.HagakiDesign.LayoutItem, ByVal isPreview As Boolean) As Boolean
             Me._layout = layout
@@ -152,6 +153,7 @@ Namespace Report
                     Return False
                 End If
             End Using
+            Return True
         End Function
 
         ''' <summary>
@@ -343,6 +345,10 @@ Namespace Report
                         rptHiroba.Document.CacheToDisk = True
                         Dim i As Integer = e.PrinterSettings.PrintStartIndex
                         Do While i <= e.PrinterSettings.PrintEndIndex
+                            ' A test print stops after the first sheet.
+                            If Me._isTestPrint Then
+                                If i > e.PrinterSettings.PrintStartIndex Then Exit Do
+                            End If
                             tmpPpaer.Clear()
                             tmpNaiyo.Clear()
                             ' Each slot takes the next row, so one sheet holds rows i to i +
@@ -446,10 +452,14 @@ Namespace Report
                             GC.Collect()
                         Loop
                     Finally
+                        For j As Integer = 0 To mergeCount - 1
+                            If Not IsNothing(imagePaper(j)) Then imagePaper(j).Dispose()
+                            If Not IsNothing(imageNaiyo(j)) Then imageNaiyo(j).Dispose()
+                        Next
                         imagePaper = Nothing
                         imageNaiyo = Nothing
-                        ' Only the canvases and their blank reports are freed here; rptHiroba
-                        ' lives on for the preview.
+                        ' The cached slot images, the canvases and their blank reports are freed
+                        ' here; rptHiroba lives on for the preview.
                         tmpPpaer.Dispose()
                         tmpPpaer = Nothing
                         tmpNaiyo.Dispose()

@@ -40,6 +40,8 @@ Namespace Report
                 Case OutputEventArgs.OutputType.File
                     Throw New NotSupportedException("除外リストのファイル出力はサポートしていません。")
             End Select
+            rpt.Document.Dispose()
+            rpt.Dispose()
             ' Set only after the print or preview has returned.
             e.PrintDialog.DialogResult = DialogResult.OK
         End Sub

@@ -144,8 +144,11 @@ Public MustInherit Class ConstantItem
 
         Dim iCd As Integer
 
+        ' A self-closing element has no end tag of its own, so the read ends at its start tag.
+        Dim isEmptyElement As Boolean = reader.IsEmptyElement
         ''ReadStartElement相当のメソッド実行
         reader.Read()
+        If isEmptyElement Then Return
 
         ' An empty element has no text node after Read.
         If reader.HasValue Then

@@ -39,8 +39,14 @@ Public Class ConstantItemCollection(Of TValue As ConstantItem)
     End Function
 
 
+    ''' <summary>
+    ''' A new list holding the same items, so adding to or removing from the copy leaves this list
+    ''' as it is.
+    ''' </summary>
     Private Function ICloneable_Clone() As Object Implements System.ICloneable.Clone
-        Return MemberwiseClone()
+        Dim copy As New ConstantItemCollection(Of TValue)
+        copy.AddRange(Me)
+        Return copy
     End Function
 
 End Class

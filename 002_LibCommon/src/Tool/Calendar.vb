@@ -238,7 +238,7 @@ Namespace Tool
                     End If
                 End If
 
-                If sTarget_tmp.Length < 10 Then
+                If sTarget_tmp.Length <= 10 Then
                     '日付区分で分割する
                     sSplits = sTarget_tmp.Split("/"c)
                     If sSplits.Length = 3 Then
