@@ -153,7 +153,7 @@ Public Class FrmMenu
     Public Sub ShowNaviForm(ByVal cmdNavi As Button, ByVal isNavigation As Boolean)
 
         Dim nextForm As Form
-        Dim beforForm As Form
+        Dim beforeForm As Form
 
         'ボタン有効無効制御
         EnabledNaviButton(cmdNavi, isNavigation)
@@ -194,9 +194,9 @@ Public Class FrmMenu
         nextForm.Show()
 
         'フォーム非表示
-        For Each beforForm In Me.MdiChildren
-            If beforForm.Equals(nextForm) = False Then
-                beforForm.Close()
+        For Each beforeForm In Me.MdiChildren
+            If beforeForm.Equals(nextForm) = False Then
+                beforeForm.Close()
             End If
         Next
 

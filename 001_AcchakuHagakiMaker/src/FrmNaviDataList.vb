@@ -14,7 +14,7 @@ Partial Public Class FrmNaviDataList
     Private Sub Form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Edits go to a copy, so the shared report data stays untouched until Next passes its
         ' check.
-        _dsReportWork = DirectCast(User.Instance.ReportData.Copy, DsReport)
+        _dsReportWork = User.Instance.ReportData.Copy
         Initialize()
         SetDefaultValue()
     End Sub

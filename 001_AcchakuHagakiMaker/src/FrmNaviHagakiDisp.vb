@@ -7,11 +7,11 @@ Imports Microsoft.VisualBasic
 Public Class FrmNaviHagakiDisp
 
     ''' <summary>
-    ''' Zero-based index of the shown record in _dsPrn.hed. The page box shows it plus one.
+    ''' Zero-based index of the shown record in _dsPrn.Hed. The page box shows it plus one.
     ''' </summary>
     Private _iCurRowIdx As Integer = 0
 
-    Private _dsPrn As LibCommon.Report.dsReport
+    Private _dsPrn As LibCommon.Report.DsReport
 
     ''' <summary>
     ''' Cached once and overlaid on every address page built afterwards.
@@ -53,7 +53,7 @@ Public Class FrmNaviHagakiDisp
         rpt.CurrentPrintDataIndex = _iCurRowIdx
 
 
-        Dim hasOutput As Boolean = rpt.Print(Setting.User.Instance.Layout(), False)
+        rpt.Print(Setting.User.Instance.Layout(), False)
 
     End Sub
 
@@ -78,11 +78,11 @@ Public Class FrmNaviHagakiDisp
         ElseIf sender.Equals(cmdNext) Then
             _iCurRowIdx = _iCurRowIdx + 1
             ' Next stops at the last record instead of wrapping.
-            If _iCurRowIdx > (_dsPrn.hed.Count - 1) Then
-                _iCurRowIdx = _dsPrn.hed.Count - 1
+            If _iCurRowIdx > (_dsPrn.Hed.Count - 1) Then
+                _iCurRowIdx = _dsPrn.Hed.Count - 1
             End If
         ElseIf sender.Equals(cmdLast) Then
-            _iCurRowIdx = _dsPrn.hed.Count - 1
+            _iCurRowIdx = _dsPrn.Hed.Count - 1
         End If
 
         SetPage()
@@ -116,8 +116,8 @@ Public Class FrmNaviHagakiDisp
                 ' becomes 1.
                 If iIdx < 1 Then
                     iIdx = 1
-                ElseIf iIdx > _dsPrn.hed.Count Then
-                    iIdx = _dsPrn.hed.Count
+                ElseIf iIdx > _dsPrn.Hed.Count Then
+                    iIdx = _dsPrn.Hed.Count
                 End If
                 ' Converts the one-based page number to the zero-based row index.
                 _iCurRowIdx = iIdx - 1
@@ -137,7 +137,7 @@ Public Class FrmNaviHagakiDisp
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub cmdZomm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdZoomOut.Click, cmdZoomIn.Click
+    Private Sub cmdZoom_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdZoomOut.Click, cmdZoomIn.Click
         Dim iOffset As Integer = 20
 
         Dim cmd As ToolStripButton = sender
@@ -313,9 +313,7 @@ Public Class FrmNaviHagakiDisp
         rptManager.PrintData = _dsPrn.CopyData(_iCurRowIdx)
         rptManager.ReportSetting = Setting.User.Instance.ReportSetting
         rptManager.HikaePrint = False
-        rptManager.HikaePrint = False
         'イメージの生成
-        Dim t As Date = Now()
 
         Dim rpt As LibReport.HagakiReportBase = rptManager.CreateReport(Setting.User.Instance.Layout.RptNmAtena, Setting.User.Instance.Layout, 0)
 
@@ -344,7 +342,7 @@ Public Class FrmNaviHagakiDisp
 
         ' Both numbers are right-aligned in five characters. For example, row 2 of 10 shows "
         ' 3/   10".
-        _txtPage.Text = String.Format("{0,5}/{1,5}", _iCurRowIdx + 1, _dsPrn.hed.Count)
+        txtPage.Text = String.Format("{0,5}/{1,5}", _iCurRowIdx + 1, _dsPrn.Hed.Count)
     End Sub
 
     ''' <summary>
@@ -359,11 +357,11 @@ Public Class FrmNaviHagakiDisp
         ElseIf iZoom > 800 Then
             iZoom = 800
         End If
-        Dim Zome As Single
+        Dim zoom As Single
         ' Percent to viewer fraction, so 75 becomes 0.75, applied to both viewers alike.
-        Zome = iZoom / 100
-        viwAtena.ReportViewer.Zoom = Zome
-        viwNaiyo.ReportViewer.Zoom = Zome
+        zoom = iZoom / 100
+        viwAtena.ReportViewer.Zoom = zoom
+        viwNaiyo.ReportViewer.Zoom = zoom
 
         Return iZoom
     End Function

@@ -34,7 +34,7 @@ Partial Class FrmNaviRelation
         Me.cmdTok_NextData = New LibControl.CsButton()
         Me.lblTok_Page = New LibControl.CsLabel()
         Me.cmdTok_PrevData = New LibControl.CsButton()
-        Me.chkTok_FirstTile = New LibControl.CsCheckBox()
+        Me.chkTok_FirstTitle = New LibControl.CsCheckBox()
         Me.lblTokFile = New LibControl.CsLabel()
         Me.grdTok = New System.Windows.Forms.DataGridView()
         Me.CsLabel2 = New LibControl.CsLabel()
@@ -77,7 +77,7 @@ Partial Class FrmNaviRelation
         Me.tpTok.Controls.Add(Me.cmdTok_NextData)
         Me.tpTok.Controls.Add(Me.lblTok_Page)
         Me.tpTok.Controls.Add(Me.cmdTok_PrevData)
-        Me.tpTok.Controls.Add(Me.chkTok_FirstTile)
+        Me.tpTok.Controls.Add(Me.chkTok_FirstTitle)
         Me.tpTok.Controls.Add(Me.lblTokFile)
         Me.tpTok.Controls.Add(Me.grdTok)
         Me.tpTok.Dock = System.Windows.Forms.DockStyle.Fill
@@ -135,16 +135,16 @@ Partial Class FrmNaviRelation
         Me.cmdTok_PrevData.TabStop = False
         Me.cmdTok_PrevData.UseVisualStyleBackColor = True
         '
-        'chkTok_FirstTile
+        'chkTok_FirstTitle
         '
-        Me.chkTok_FirstTile.AutoSize = True
-        Me.chkTok_FirstTile.IsEnterToNextControl = True
-        Me.chkTok_FirstTile.Location = New System.Drawing.Point(569, 448)
-        Me.chkTok_FirstTile.Name = "chkTok_FirstTile"
-        Me.chkTok_FirstTile.Size = New System.Drawing.Size(226, 19)
-        Me.chkTok_FirstTile.TabIndex = 2
-        Me.chkTok_FirstTile.Text = "最初の1件をタイトルにする"
-        Me.chkTok_FirstTile.UseVisualStyleBackColor = True
+        Me.chkTok_FirstTitle.AutoSize = True
+        Me.chkTok_FirstTitle.IsEnterToNextControl = True
+        Me.chkTok_FirstTitle.Location = New System.Drawing.Point(569, 448)
+        Me.chkTok_FirstTitle.Name = "chkTok_FirstTitle"
+        Me.chkTok_FirstTitle.Size = New System.Drawing.Size(226, 19)
+        Me.chkTok_FirstTitle.TabIndex = 2
+        Me.chkTok_FirstTitle.Text = "最初の1件をタイトルにする"
+        Me.chkTok_FirstTitle.UseVisualStyleBackColor = True
         '
         'lblTokFile
         '
@@ -344,7 +344,7 @@ Partial Class FrmNaviRelation
     Friend WithEvents grdTok As System.Windows.Forms.DataGridView
     Friend WithEvents lblTokFile As LibControl.CsLabel
     Friend WithEvents CsLabel2 As LibControl.CsLabel
-    Friend WithEvents chkTok_FirstTile As LibControl.CsCheckBox
+    Friend WithEvents chkTok_FirstTitle As LibControl.CsCheckBox
     Friend WithEvents cmdTok_NextData As LibControl.CsButton
     Friend WithEvents lblTok_Page As LibControl.CsLabel
     Friend WithEvents cmdTok_PrevData As LibControl.CsButton

@@ -67,7 +67,7 @@ Public Class FrmNaviRelation
         ' moving to the data list.
         With Setting.User.Instance
             '最初の一件をタイトルにするかどうか
-            .IsFirstTitleTok = Me.chkTok_FirstTile.Checked
+            .IsFirstTitleTok = Me.chkTok_FirstTitle.Checked
             ' Each proc copies its grid links back into its relation items.
             For Each proc As PageProcBase In _procs
                 '新ができた時にはココに処理を追加する
@@ -107,7 +107,7 @@ Public Class FrmNaviRelation
             AddHandler Me.grdTok.CellMouseDown, AddressOf tokProc.grd_CellMouseDown
             AddHandler Me.cmdTok_PrevData.Click, AddressOf tokProc.cmdMoveData_Click
             AddHandler Me.cmdTok_NextData.Click, AddressOf tokProc.cmdMoveData_Click
-            AddHandler Me.chkTok_FirstTile.CheckedChanged, AddressOf tokProc.chkFirstTitle_CheckedChanged
+            AddHandler Me.chkTok_FirstTitle.CheckedChanged, AddressOf tokProc.chkFirstTitle_CheckedChanged
             '初期化
             tokProc.Initialize()
             _procs.Add(tokProc)
@@ -126,7 +126,7 @@ Public Class FrmNaviRelation
         Me.lblTokFile.Text = "得意先ファイル: " & userSetting.TokFilePathDM         'ファイル読み込み元
         ' CheckedChanged is already wired here, so this call can run SetData while the grid still
         ' has no rows. Only the page label changes.
-        Me.chkTok_FirstTile.Checked = userSetting.IsFirstTitleTok                   '最初の一件をタイトルにするか？
+        Me.chkTok_FirstTitle.Checked = userSetting.IsFirstTitleTok                   '最初の一件をタイトルにするか？
         userSetting = Nothing
 
         'データの表示初期化
@@ -225,7 +225,7 @@ Public Class FrmNaviRelation
         Public Sub Clear()
             ' With no NullValue, rows without a key would show the grid's default placeholder
             ' image.
-            DirectCast(Me._grd.Columns(0), DataGridViewImageColumn).DefaultCellStyle.NullValue = Nothing
+            DirectCast(Me._grd.Columns(FrmNaviRelation.GridCol.Key), DataGridViewImageColumn).DefaultCellStyle.NullValue = Nothing
             '行数設定
             Me._grd.Rows.Add(Me._Relation.Length)
             '列設定
@@ -258,17 +258,17 @@ Public Class FrmNaviRelation
             Dim colIndex As Integer
 
             'Openダイアログを表示し得意先ファイルのフィールドを選択させる
-            Dim hagakiFiledName As String = Me._grd(FrmNaviRelation.GridCol.HagakiField, e.RowIndex).Value.ToString
+            Dim hagakiFieldName As String = Me._grd(FrmNaviRelation.GridCol.HagakiField, e.RowIndex).Value.ToString
             ' The dialog receives the table and the current title setting so it can list the
             ' columns in the same way.
-            Using frmDialog As FrmRelationDialog = New FrmRelationDialog(hagakiFiledName, Me._tbl, Me._chkFirstTitle.Checked)
+            Using frmDialog As FrmRelationDialog = New FrmRelationDialog(hagakiFieldName, Me._tbl, Me._chkFirstTitle.Checked)
                 '得意割付データグリッドの一番左上のX，Y座標を求める
                 Dim x As Integer
                 ' The top of the dialog is lined up with the top of the first tab page.
                 Dim y As Integer = Me._owner.TabControl1.TabPages(0).PointToScreen(New Point(0, 0)).Y
                 x = Me._grd.PointToScreen(New Point(0, 0)).X
                 'フィールド名の列の右に表示する(フィールド名の列までの幅をx座標に足す)
-                For y1 As Integer = 0 To 3
+                For y1 As Integer = FrmNaviRelation.GridCol.Key To FrmNaviRelation.GridCol.SelectFieldName
                     ' This adds the widths of the Key, Require, HagakiField and SelectFieldName
                     ' columns, so the dialog opens to the right of the field-name column.
                     x += Me._grd.Columns(y1).Width
@@ -380,19 +380,19 @@ Public Class FrmNaviRelation
                 iRowIdx = Me._iRowIdx + 1
             End If
             '全ての行で行う
-            Dim intSelectFilsd As Object
+            Dim intSelectField As Object
             For y As Integer = 0 To Me._grd.Rows.Count - 1
 
                 ' Nothing means the user has not linked this row.
-                intSelectFilsd = Me._grd(FrmNaviRelation.GridCol.SelectFieldIndex, y).Value
+                intSelectField = Me._grd(FrmNaviRelation.GridCol.SelectFieldIndex, y).Value
                 '割付項目が未割付なら
-                If IsNothing(intSelectFilsd) Then
+                If IsNothing(intSelectField) Then
                     '割付フィールド名とデータを空欄にする
                     Me._grd(FrmNaviRelation.GridCol.SelectFieldName, y).Value = Nothing
                     Me._grd(FrmNaviRelation.GridCol.Data, y).Value = Nothing
                     '正常な設定なら
                 Else
-                    iTblIdx = CInt(intSelectFilsd)
+                    iTblIdx = CInt(intSelectField)
                     '割付フィールドインデックスが得意先ファイルの列数以上ならエラー，
                     'あるいは-1とは
                     If iTblIdx > _tbl.Columns.Count - 1 OrElse iTblIdx = -1 Then
@@ -470,7 +470,7 @@ Public Class FrmNaviRelation
             ' This is the customer table loaded from the file shown in lblTokFile.
             MyBase._tbl = Setting.User.Instance.UserData.Tables("TOK")
             MyBase._grd = Me._owner.grdTok
-            MyBase._chkFirstTitle = Me._owner.chkTok_FirstTile
+            MyBase._chkFirstTitle = Me._owner.chkTok_FirstTitle
             MyBase._lblPage = Me._owner.lblTok_Page
             MyBase._cmdPrevData = Me._owner.cmdTok_PrevData
             MyBase._cmdNextData = Me._owner.cmdTok_NextData

@@ -32,7 +32,7 @@ Partial Class FrmRelationDialog
         Me.lblPage = New LibControl.CsLabel
         Me.cmdPrevData = New LibControl.CsButton
         Me.cmdClose = New LibControl.CsButton
-        Me.chkTile = New LibControl.CsCheckBox
+        Me.chkTitle = New LibControl.CsCheckBox
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -136,24 +136,24 @@ Partial Class FrmRelationDialog
         Me.cmdClose.Text = "閉じる"
         Me.cmdClose.UseVisualStyleBackColor = False
         '
-        'chkTile
+        'chkTitle
         '
-        Me.chkTile.AutoSize = True
-        Me.chkTile.BackColor = System.Drawing.Color.Transparent
-        Me.chkTile.IsEnterToNextControl = True
-        Me.chkTile.Location = New System.Drawing.Point(20, 366)
-        Me.chkTile.Name = "chkTile"
-        Me.chkTile.Size = New System.Drawing.Size(226, 19)
-        Me.chkTile.TabIndex = 1
-        Me.chkTile.Text = "最初の1件をタイトルにする"
-        Me.chkTile.UseVisualStyleBackColor = False
+        Me.chkTitle.AutoSize = True
+        Me.chkTitle.BackColor = System.Drawing.Color.Transparent
+        Me.chkTitle.IsEnterToNextControl = True
+        Me.chkTitle.Location = New System.Drawing.Point(20, 366)
+        Me.chkTitle.Name = "chkTitle"
+        Me.chkTitle.Size = New System.Drawing.Size(226, 19)
+        Me.chkTitle.TabIndex = 1
+        Me.chkTitle.Text = "最初の1件をタイトルにする"
+        Me.chkTitle.UseVisualStyleBackColor = False
         '
         'FrmRelationDialog
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
         Me.BackgroundImage = My.Resources.Resources.background
         Me.ClientSize = New System.Drawing.Size(573, 447)
-        Me.Controls.Add(Me.chkTile)
+        Me.Controls.Add(Me.chkTitle)
         Me.Controls.Add(Me.cmdClose)
         Me.Controls.Add(Me.cmdNextData)
         Me.Controls.Add(Me.lblPage)
@@ -177,6 +177,6 @@ Partial Class FrmRelationDialog
     Friend WithEvents cmdClose As LibControl.CsButton
     Friend WithEvents Column1 As System.Windows.Forms.DataGridViewLinkColumn
     Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents chkTile As LibControl.CsCheckBox
+    Friend WithEvents chkTitle As LibControl.CsCheckBox
 
 End Class

@@ -50,7 +50,7 @@ Public Class FrmRelationDialog
                           ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' If this changes the state, CheckedChanged runs SetData before the call below.
-        chkTile.Checked = _chkFirstTitle            '最初の1件をタイトルにする
+        chkTitle.Checked = _chkFirstTitle            '最初の1件をタイトルにする
 
         ' データ設定
         SetData()
@@ -74,7 +74,7 @@ Public Class FrmRelationDialog
             _iRowIdx += 1
 
             Dim iMaxRow As Integer = _tbl.Rows.Count
-            If chkTile.Checked = True Then
+            If chkTitle.Checked = True Then
                 iMaxRow -= 1
             End If
             ' Stays on the last page, whose count excludes the title row, and on the first page
@@ -116,7 +116,7 @@ Public Class FrmRelationDialog
         ' the table column index.
         _SelectFieldIndex = e.RowIndex                              '選択行
         ' The check state is only handed back on OK; Close leaves the value passed in.
-        _chkFirstTitle = chkTile.Checked                            '最初の1件をタイトルにするチェック状態
+        _chkFirstTitle = chkTitle.Checked                            '最初の1件をタイトルにするチェック状態
         Me.DialogResult = System.Windows.Forms.DialogResult.OK     'フォームOK
 
     End Sub
@@ -128,7 +128,7 @@ Public Class FrmRelationDialog
     ''' </summary>
     ''' <param name="sender">イベントの送信元</param>
     ''' <param name="e">イベント データを格納している EventArg</param>
-    Private Sub chkTile_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkTile.CheckedChanged
+    Private Sub chkTitle_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkTitle.CheckedChanged
 
         ' Toggling the title option shifts the data rows and page count, so paging restarts at the
         ' first record.
@@ -150,7 +150,7 @@ Public Class FrmRelationDialog
         ' With the title option on, row 0 supplies the field names, so data starts at row 1 and
         ' the page count drops by one. Example: 5 table rows show pages 1 to 4, and page 1
         ' displays row 1.
-        If chkTile.Checked = True Then
+        If chkTitle.Checked = True Then
             iMaxRow -= 1
             iDispRow += 1
         End If
@@ -160,7 +160,7 @@ Public Class FrmRelationDialog
             .Rows.Clear()
 
             For ii As Integer = 0 To (_tbl.Columns.Count - 1)
-                If chkTile.Checked = True Then
+                If chkTitle.Checked = True Then
                     ' If the table holds only the title row, no grid rows are added and the page
                     ' label reads 1/0.
                     If iDispRow <= (_tbl.Rows.Count - 1) Then

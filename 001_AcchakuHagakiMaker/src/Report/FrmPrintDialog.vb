@@ -6,7 +6,6 @@ Imports System.IO.Path
 Imports System.Drawing.Printing
 Imports System.Xml
 Imports System.Xml.Serialization
-Imports LibCommon.Common
 Imports LibCommon.Report
 Imports LibCommon
 
@@ -117,10 +116,10 @@ Public Class FrmPrintDialog : Inherits LibControl.CsForm
     ''' The fields must be set before MyBase.ShowDialog, because the Load handler reads _isHagaki to
     ''' pick the settings file and the defaults.
     ''' </summary>
-    Public Shadows Function ShowDialog(ByVal isHagaki As Boolean, ByVal isTestPrint As Boolean, ByVal sDispPrintPont As String) As DialogResult
+    Public Shadows Function ShowDialog(ByVal isHagaki As Boolean, ByVal isTestPrint As Boolean, ByVal sDispPrintPoint As String) As DialogResult
         _isHagaki = isHagaki
         _isTestPrint = isTestPrint
-        _sDispPrintPoint = sDispPrintPont
+        _sDispPrintPoint = sDispPrintPoint
         Return MyBase.ShowDialog()
     End Function
 
@@ -149,7 +148,7 @@ Public Class FrmPrintDialog : Inherits LibControl.CsForm
         ' Controls are copied into the settings before saving, so the file and the event both see
         ' what is on screen.
         SetControlToPrinterSetting()
-        SerializaPrinterSetting()
+        SerializePrinterSetting()
 
         Dim outputArgs As New OutputEventArgs
         If sender.Equals(cmdPrn) Then
@@ -195,7 +194,7 @@ Public Class FrmPrintDialog : Inherits LibControl.CsForm
 
 #Region "内部関数"
     Private Sub Initialize()
-        DeserializaPrinterSetting()
+        DeserializePrinterSetting()
 
         'プリンタ名
         cboPrinterNm.Items.AddRange(GetPrinterNmList())
@@ -366,7 +365,7 @@ Public Class FrmPrintDialog : Inherits LibControl.CsForm
         Return retValue
     End Function
 
-    Private Sub SerializaPrinterSetting()
+    Private Sub SerializePrinterSetting()
         Dim pathXMLFile As String
         If _isHagaki Then
             pathXMLFile = String.Format(XMLPATH, "Hagaki")
@@ -381,7 +380,7 @@ Public Class FrmPrintDialog : Inherits LibControl.CsForm
         End Using
     End Sub
 
-    Private Sub DeserializaPrinterSetting()
+    Private Sub DeserializePrinterSetting()
         Dim pathXMLFile As String
         If _isHagaki Then
             pathXMLFile = String.Format(XMLPATH, "Hagaki")

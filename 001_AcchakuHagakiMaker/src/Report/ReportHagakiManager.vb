@@ -124,7 +124,7 @@ Namespace Report
                                      layout, _
                                      _dsPrintData, _
                                      iPrintDataIndex)
-            CType(rptAtena, DataDynamics.ActiveReports.ActiveReport).Run()
+            rptAtena.Run()
             Return rptAtena
         End Function
 
@@ -200,7 +200,7 @@ Namespace Report
                                                          Me._dsPrintData, _
                                                          i)
                                 Try
-                                    Me.SetReprtPaper(rptAtena, e.PrinterSettings)
+                                    Me.SetReportPaper(rptAtena, e.PrinterSettings)
                                     rptAtena.Run()
                                     ' Exit Try still runs the Finally block, so the address report
                                     ' is disposed on this path too.
@@ -218,7 +218,7 @@ Namespace Report
                                                                  Me._dsPrintData, _
                                                                  i)
                                         Try
-                                            Me.SetReprtPaper(rptImage, e.PrinterSettings)
+                                            Me.SetReportPaper(rptImage, e.PrinterSettings)
                                             rptImage.Run()
                                             ' Cloned before the Finally disposes the source
                                             ' document.
@@ -249,7 +249,7 @@ Namespace Report
                                                              Me._dsPrintData, _
                                                              i)
                                     Try
-                                        Me.SetReprtPaper(rptNaiyo, e.PrinterSettings)
+                                        Me.SetReportPaper(rptNaiyo, e.PrinterSettings)
                                         rptNaiyo.Run()
                                         imageNaiyo = CType(rptNaiyo.Document.Pages(0).Clone, DataDynamics.ActiveReports.Document.Page)
                                     Finally
@@ -332,7 +332,7 @@ Namespace Report
                     Me.SetReportSetting(rptNaiyo, e.PrinterSettings)
                     rptPaper.Run()
                     rptNaiyo.Run()
-                    Dim tmpPpaer As DataDynamics.ActiveReports.Document.Page = rptPaper.Document.Pages(0)
+                    Dim tmpPaper As DataDynamics.ActiveReports.Document.Page = rptPaper.Document.Pages(0)
                     Dim tmpNaiyo As DataDynamics.ActiveReports.Document.Page = rptNaiyo.Document.Pages(0)
                     ' One cached image per slot, because each slot is rendered with different
                     ' margins and cannot reuse another slot's page.
@@ -349,7 +349,7 @@ Namespace Report
                             If Me._isTestPrint Then
                                 If i > e.PrinterSettings.PrintStartIndex Then Exit Do
                             End If
-                            tmpPpaer.Clear()
+                            tmpPaper.Clear()
                             tmpNaiyo.Clear()
                             ' Each slot takes the next row, so one sheet holds rows i to i +
                             ' mergeCount - 1.
@@ -366,7 +366,7 @@ Namespace Report
                                         Me.SetReportSetting(rptAtena, e.PrinterSettings, j)
                                         rptAtena.Run()
                                         If String.IsNullOrEmpty(rptAtena.ImageReportName) Then
-                                            tmpPpaer.Overlay(CType(rptAtena.Document.Pages(0).Clone, DataDynamics.ActiveReports.Document.Page))
+                                            tmpPaper.Overlay(CType(rptAtena.Document.Pages(0).Clone, DataDynamics.ActiveReports.Document.Page))
                                             Exit Try
                                         End If
                                         ' Rendered once per slot, from the first row printed in
@@ -388,10 +388,10 @@ Namespace Report
                                                 rptImage = Nothing
                                             End Try
                                         End If
-                                        tmpPpaer.Overlay(CType(rptAtena.Document.Pages(0).Clone, DataDynamics.ActiveReports.Document.Page))
+                                        tmpPaper.Overlay(CType(rptAtena.Document.Pages(0).Clone, DataDynamics.ActiveReports.Document.Page))
 
                                         Dim currentProc As System.Diagnostics.Process = System.Diagnostics.Process.GetCurrentProcess()
-                                        tmpPpaer.Overlay(imagePaper(j))
+                                        tmpPaper.Overlay(imagePaper(j))
 
                                     Finally
                                         rptAtena.Document.Pages.Dispose()
@@ -430,7 +430,7 @@ Namespace Report
                             ' The canvases are cloned because they are cleared and refilled for
                             ' the next sheet.
                             If e.PrinterSettings.PrintKind <> CsPrinterSettings.PrintKindType.Naiyo Then
-                                rptHiroba.Document.Pages.Add(CType(tmpPpaer.Clone, DataDynamics.ActiveReports.Document.Page))
+                                rptHiroba.Document.Pages.Add(CType(tmpPaper.Clone, DataDynamics.ActiveReports.Document.Page))
                             End If
                             If e.PrinterSettings.PrintKind <> CsPrinterSettings.PrintKindType.Atena Then
                                 rptHiroba.Document.Pages.Add(CType(tmpNaiyo.Clone, DataDynamics.ActiveReports.Document.Page))
@@ -460,8 +460,8 @@ Namespace Report
                         imageNaiyo = Nothing
                         ' The cached slot images, the canvases and their blank reports are freed
                         ' here; rptHiroba lives on for the preview.
-                        tmpPpaer.Dispose()
-                        tmpPpaer = Nothing
+                        tmpPaper.Dispose()
+                        tmpPaper = Nothing
                         tmpNaiyo.Dispose()
                         tmpNaiyo = Nothing
                         rptPaper.Document.Pages.Dispose()
@@ -549,7 +549,7 @@ Namespace Report
                 rpt.ReportSetting = _rptSetting
                 rpt.IsHikaePrint = _isHikaePrint
                 rpt.LayoutAtena = layout
-                Me.SetVertialPrinter(rpt, layout)
+                Me.SetVerticalPrinter(rpt, layout)
                 Return rpt
             End If
             Return Nothing
@@ -557,10 +557,10 @@ Namespace Report
 
         ''' <summary>
         ''' Picks the paper size from the layout direction: the Tsujo kinds use A6, the Acchaku
-        ''' kinds A5, and any other direction leaves it unchanged. Output later calls SetReprtPaper,
+        ''' kinds A5, and any other direction leaves it unchanged. Output later calls SetReportPaper,
         ''' which overwrites PaperKind with the dialog's paper.
         ''' </summary>
-        Private Sub SetVertialPrinter(ByVal rpt As DataDynamics.ActiveReports.ActiveReport, _
+        Private Sub SetVerticalPrinter(ByVal rpt As DataDynamics.ActiveReports.ActiveReport, _
                                       ByVal layout As LibCommon.HagakiDesign.LayoutItem)
             rpt.Document.Printer.PrinterName = ""
             Select Case layout.DirectionKbn
@@ -583,7 +583,7 @@ Namespace Report
                                                ByVal iMergeIdx As Integer)
             Dim merge As LibCommon.Report.ReportPaperType = _
                 LibCommon.Report.ReportPaperType.Find(printerSetting.ReportPaperCd)
-            If _layout.RptNmNaiyo = CType(rpt, Object).GetType.Name Then
+            If _layout.RptNmNaiyo = rpt.GetType.Name Then
                 Me.SetReportSetting_RightToLeft(rpt, printerSetting, merge.MergeCount, merge.MergeColCnt, iMergeIdx)
             Else
                 Me.SetReportSetting_LeftToRight(rpt, printerSetting, merge.MergeCount, merge.MergeColCnt, iMergeIdx)
@@ -595,13 +595,13 @@ Namespace Report
         ''' column is the index divided by the row count. Example with 4 slots and 2 rows: 0
         ''' top-left, 1 bottom-left, 2 top-right, 3 bottom-right.
         ''' </summary>
-        Private Sub SetReportSetting_TopToButtom(ByVal rpt As DataDynamics.ActiveReports.ActiveReport, _
+        Private Sub SetReportSetting_TopToBottom(ByVal rpt As DataDynamics.ActiveReports.ActiveReport, _
                                                  ByVal printerSetting As CsPrinterSettings, _
                                                  ByVal iMergeTotal As Integer, _
                                                  ByVal iRowCnt As Integer, _
                                                  ByVal iMergeIdx As Integer)
 
-            Me.SetReprtPaper(rpt, printerSetting)
+            Me.SetReportPaper(rpt, printerSetting)
             ' CInt rounds half to even, so a total that is not a multiple of the count gives an
             ' uneven grid, e.g. 5 / 2 = 2.5 becomes 2. A count of zero makes CInt overflow.
             Dim iColCnt As Integer = CInt(iMergeTotal / iRowCnt)
@@ -619,7 +619,7 @@ Namespace Report
 
             ' 行の計算
             If iRowCnt > 1 Then
-                Dim idx As Integer = CInt(iMergeIdx Mod iRowCnt)
+                Dim idx As Integer = iMergeIdx Mod iRowCnt
                 ' The slot is selected by growing the margins, leaving exactly one cell printable.
                 ' Example: paper height 11.69 in, 2 rows, second row: Top grows by 5.845 and
                 ' Bottom by 0.
@@ -645,8 +645,8 @@ Namespace Report
                                                  ByVal iColCnt As Integer, _
                                                  ByVal iMergeIdx As Integer)
 
-            Me.SetReprtPaper(rpt, printerSetting)
-            ' Same rounding rule as in SetReportSetting_TopToButtom; MergeColCnt must be at least
+            Me.SetReportPaper(rpt, printerSetting)
+            ' Same rounding rule as in SetReportSetting_TopToBottom; MergeColCnt must be at least
             ' 1.
             Dim iRowCnt As Integer = CInt(iMergeTotal / iColCnt)
             Dim fHeight As Single
@@ -662,14 +662,14 @@ Namespace Report
             ' 行の計算
             If iRowCnt > 1 Then
                 Dim idx As Integer = CInt(Math.Floor(CDbl(iMergeIdx / iColCnt)))
-                ' Added to the margins SetReprtPaper has just set, so the printer offset is kept
+                ' Added to the margins SetReportPaper has just set, so the printer offset is kept
                 ' inside each cell.
                 rpt.PageSettings.Margins.Top += fHeight * idx
                 rpt.PageSettings.Margins.Bottom += fHeight * (iRowCnt - (idx + 1))
             End If
             ' 列の計算
             If iColCnt > 1 Then
-                Dim idx As Integer = CInt(iMergeIdx Mod iColCnt)
+                Dim idx As Integer = iMergeIdx Mod iColCnt
                 rpt.PageSettings.Margins.Left += fWidth * idx
                 rpt.PageSettings.Margins.Right += fWidth * (iColCnt - (idx + 1))
             End If
@@ -684,7 +684,7 @@ Namespace Report
                                                  ByVal iColCnt As Integer, _
                                                  ByVal iMergeIdx As Integer)
 
-            Me.SetReprtPaper(rpt, printerSetting)
+            Me.SetReportPaper(rpt, printerSetting)
             Dim iRowCnt As Integer = CInt(iMergeTotal / iColCnt)
             Dim fHeight As Single
             Dim fWidth As Single
@@ -706,7 +706,7 @@ Namespace Report
             If iColCnt > 1 Then
                 ' Example with 2 columns: index 0 lands in column 1 (right) and index 1 in column
                 ' 0 (left).
-                Dim idx As Integer = CInt(iColCnt - (iMergeIdx Mod iColCnt) - 1)
+                Dim idx As Integer = iColCnt - (iMergeIdx Mod iColCnt) - 1
                 rpt.PageSettings.Margins.Left += fWidth * idx
                 rpt.PageSettings.Margins.Right += fWidth * (iColCnt - (idx + 1))
             End If

@@ -5,13 +5,13 @@ Namespace Report
         Protected Sub SetReportSetting(ByVal rpt As DataDynamics.ActiveReports.ActiveReport, ByVal printerSetting As CsPrinterSettings)
             rpt.Document.Printer.PrinterName = printerSetting.PrinterName
             rpt.Document.Printer.PrinterSettings = printerSetting
-            Me.SetReprtPaper(rpt, printerSetting)
+            Me.SetReportPaper(rpt, printerSetting)
         End Sub
 
         ''' <summary>
         ''' PaperSize is in hundredths of an inch, e.g. 827 becomes 8.27 in.
         ''' </summary>
-        Protected Sub SetReprtPaper(ByVal rpt As DataDynamics.ActiveReports.ActiveReport, _
+        Protected Sub SetReportPaper(ByVal rpt As DataDynamics.ActiveReports.ActiveReport, _
                                     ByVal printerSetting As CsPrinterSettings)
             rpt.PageSettings.PaperName = printerSetting.DefaultPageSettings.PaperSize.PaperName
             rpt.PageSettings.PaperKind = printerSetting.DefaultPageSettings.PaperSize.Kind

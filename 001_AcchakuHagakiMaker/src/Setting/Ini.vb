@@ -26,8 +26,7 @@ Namespace Setting
         ''' FormatException.
         ''' </summary>
         Public Shared Sub Load()
-            Dim dic As New Dictionary(Of String, String)
-            dic = Tool.IniFile.LoadIni(IniFilePath, Constant.Enc.ShiftJis)
+            Dim dic As Dictionary(Of String, String) = Tool.IniFile.LoadIni(IniFilePath, Constant.Enc.ShiftJis)
             ' The new instance is assigned before the keys are checked. After a FormatException,
             ' Instance holds an object with default values, not Nothing.
             _Instance = New Ini

@@ -175,7 +175,7 @@ Namespace Setting
 
             Dim ds As New DataSet
             ' The customer CSV is always decoded as Shift_JIS.
-            Dim disannaiCharCode As System.Text.Encoding = Constant.Enc.ShiftJis
+            Dim charCode As System.Text.Encoding = Constant.Enc.ShiftJis
             Dim separator As Char
             ' 区切りの設定（画面入力でない場合は変換する）
             If Me._ReadFilekbn = LocalConstant.ReadFileType.Other Then
@@ -189,7 +189,7 @@ Namespace Setting
                 If readErr Then
                     ' Read with no header row into a table named "TOK". Any title row is skipped
                     ' later, in CreateReportDataFromTok.
-                    ds.Tables.Add(Tool.CsvFile.ReadToDataTable(param, disannaiCharCode, separator, False, "TOK"))
+                    ds.Tables.Add(Tool.CsvFile.ReadToDataTable(param, charCode, separator, False, "TOK"))
                 End If
             Catch ex As System.IO.IOException
                 ' I/O errors such as a locked file reach the user as a UserException carrying the
