@@ -3,7 +3,7 @@
 # display where there is none.
 set -euo pipefail
 cd "$(dirname "$0")"
-exe=001_AcchakuHagakiMaker/src/bin/Debug/AcchakuHagakiMaker.exe
+exe=AcchakuHagakiMaker/src/bin/Debug/AcchakuHagakiMaker.exe
 [ -f "$exe" ] || dotnet build AcchakuHagakiMaker.sln -nologo -v q
 source stubs/printer/start.sh >/dev/null
 export MONO_IOMAP=all
