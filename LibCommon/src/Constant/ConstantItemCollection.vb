@@ -12,7 +12,7 @@ Public Class ConstantItemCollection(Of TValue As ConstantItem)
     Public Function GetItem(ByVal cd As Integer) As TValue
 
         For i As Integer = 0 To Me.Count - 1
-            If cd = CType(Me(i), ConstantItem).Cd Then Return Me(i)
+            If cd = Me(i).Cd Then Return Me(i)
         Next
 
         Return Nothing
@@ -26,7 +26,7 @@ Public Class ConstantItemCollection(Of TValue As ConstantItem)
     Public Function GetItem(ByVal name As String) As TValue
 
         For i As Integer = 0 To Me.Count - 1
-            If name = CType(Me(i), ConstantItem).Name Then Return Me(i)
+            If name = Me(i).Name Then Return Me(i)
         Next
 
         Return Nothing

@@ -100,7 +100,7 @@ Namespace Report
         ''' × 2 = 4 and A4Tate2 is 1 × 2 = 2; keep that when adding an entry.
         ''' </summary>
         Private Sub New(ByVal cd As Integer, ByVal name As String, ByVal paperKind As PaperKind, ByVal paperSize As Size, _
-                        ByVal landscape As Boolean, ByVal mergeCount As Integer, ByVal mergeColCnt As Integer, ByVal mergeRowCont As Integer)
+                        ByVal landscape As Boolean, ByVal mergeCount As Integer, ByVal mergeColCnt As Integer, ByVal mergeRowCnt As Integer)
             Me._cd = cd
             Me._name = name
             Me._paperKind = paperKind
@@ -108,7 +108,7 @@ Namespace Report
             Me._landscape = landscape
             Me._mergeCount = mergeCount
             Me._mergeColCnt = mergeColCnt
-            Me._mergeRowCnt = mergeRowCont
+            Me._mergeRowCnt = mergeRowCnt
             Items.Add(Me)
         End Sub
 
