@@ -149,7 +149,7 @@ Public Class RptAtenaA6Yoko : Inherits HagakiReportBase
 			Fields("TokAtena").Value = strTokAtena
 
 			'郵便番号をバーコード用文字列に変換
-			strBarCode = ReportTool.PostBarcode.ConvPostAddrNo(dsTokRow.TokYubin.ToString, dsTokRow.TokAddr1.ToString.Trim & dsTokRow.TokAddr2.ToString.Trim)
+			strBarCode = ReportTool.PostBarcode.ConvPostAddrNo(dsTokRow.TokYubin, dsTokRow.TokAddr1.Trim & dsTokRow.TokAddr2.Trim)
 			' A converted barcode string over 20 characters prints no barcode at all rather than a
 			' cut-off one.
 			If strBarCode.Length > 20 Then

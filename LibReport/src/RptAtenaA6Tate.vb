@@ -75,34 +75,34 @@ Public Class RptAtenaA6Tate : Inherits HagakiReportBase
                 Busho = ReportTool.StringConnectCrLf(TokBusho1, TokBusho2)
 
                 '担当者役職
-                Dim tanToku As String = String.Empty
+                Dim tokTanto As String = String.Empty
                 If ReportSetting.IsPrintTantoYaku = True Then
-                    tanToku = rwTok.TokYakuNm
+                    tokTanto = rwTok.TokYakuNm
                 End If
 
                 'ご担当者名を設定（役職が空の時はご担当者名のみ）
                 If ReportSetting.IsPrintTanto = True Then
                     ' A title alone, a name alone, or "title name" joined by a space. An empty
                     ' name never leaves a trailing space.
-                    If String.IsNullOrEmpty(tanToku) Then
-                        tanToku = rwTok.TokTanNm
+                    If String.IsNullOrEmpty(tokTanto) Then
+                        tokTanto = rwTok.TokTanNm
                     Else
                         If String.IsNullOrEmpty(rwTok.TokTanNm) = False Then
-                            tanToku = tanToku + " " + rwTok.TokTanNm
+                            tokTanto = tokTanto + " " + rwTok.TokTanNm
                         End If
                     End If
                 End If
                 '部署名と担当者を結合
-                Dim tanageTok As String = String.Empty
+                Dim tokAtena As String = String.Empty
                 ' Department lines and the contact are joined with CRLF only when both are
                 ' present, so no blank line is printed.
                 If String.IsNullOrEmpty(Busho) Then
-                    tanageTok = tanToku
+                    tokAtena = tokTanto
                 Else
-                    If String.IsNullOrEmpty(tanToku) Then
-                        tanageTok = Busho
+                    If String.IsNullOrEmpty(tokTanto) Then
+                        tokAtena = Busho
                     Else
-                        tanageTok = ReportTool.StringConnectCrLf(Busho, tanToku)
+                        tokAtena = ReportTool.StringConnectCrLf(Busho, tokTanto)
                     End If
                 End If
 
@@ -120,19 +120,19 @@ Public Class RptAtenaA6Tate : Inherits HagakiReportBase
                 End If
 
                 '請求先名を表示の場合、敬称を追記
-                If String.IsNullOrEmpty(tanageTok) Then
+                If String.IsNullOrEmpty(tokAtena) Then
                     TokNm = TokNm + " " + myKeisho
                 Else
-                    tanageTok = tanageTok + " " + myKeisho
+                    tokAtena = tokAtena + " " + myKeisho
                 End If
 
                 Fields("TokYubin").Value = rwTok.TokYubin
                 Fields("TokAddr").Value = ReportTool.StringConnectCrLf(rwTok.TokAddr1, rwTok.TokAddr2)
                 Fields("TokNm").Value = TokNm
-                Fields("TokAtena").Value = tanageTok
+                Fields("TokAtena").Value = tokAtena
                 '2008.12.24 郵便番号小文字→漢数字変換をやめ、半角数字にする
                 '2009.04.23 FROM
-                Dim postCdGuide As String = ReportTool.PostBarcode.ConvPostAddrNo(rwTok.TokYubin.ToString, rwTok.TokAddr1.ToString.Trim + rwTok.TokAddr2.ToString.Trim)
+                Dim postCdGuide As String = ReportTool.PostBarcode.ConvPostAddrNo(rwTok.TokYubin, rwTok.TokAddr1.Trim + rwTok.TokAddr2.Trim)
                 ' A guide longer than 20 characters prints no barcode at all.
                 If postCdGuide.Length > 20 Then
                     Fields("BarCd").Value = ""
@@ -185,16 +185,16 @@ Public Class RptAtenaA6Tate : Inherits HagakiReportBase
                         Me.txtKitte1.Visible = False
                         Me.txtKitte2.Visible = False
                     Case Constant.KitteWakuKbn.Betuno
-                        Me.txtKitte1.Text = CType(Constant.KitteWakuKbn.Betuno, Constant.ConstantItem).Name
+                        Me.txtKitte1.Text = Constant.KitteWakuKbn.Betuno.Name
                     Case Constant.KitteWakuKbn.Kouno
-                        Me.txtKitte1.Text = CType(Constant.KitteWakuKbn.Kouno, Constant.ConstantItem).Name
+                        Me.txtKitte1.Text = Constant.KitteWakuKbn.Kouno.Name
                 End Select
 
                 ' The lines are compared by Cd, so they show only for Betuno or Kouno. Tujo shows
                 ' one line, Kokoku3 two and Kokoku7 three. Any other PostType leaves them as they
                 ' were.
-                If CType(ReportSetting.KitteWakuKbn, Constant.ConstantItem).Cd = CType(Constant.KitteWakuKbn.Betuno, Constant.ConstantItem).Cd _
-                    OrElse CType(ReportSetting.KitteWakuKbn, Constant.ConstantItem).Cd = CType(Constant.KitteWakuKbn.Kouno, Constant.ConstantItem).Cd Then
+                If ReportSetting.KitteWakuKbn.Cd = Constant.KitteWakuKbn.Betuno.Cd _
+                    OrElse ReportSetting.KitteWakuKbn.Cd = Constant.KitteWakuKbn.Kouno.Cd Then
 
                     Select Case ReportSetting.PostType
                         Case Constant.PostType.Tujo

@@ -67,19 +67,19 @@ Public Class RptAtenaDefA6Tate
                 strTokBushoNm = ReportTool.StringConnectCrLf(strBusho1, strBusho2)
 
                 '請求先役職名 + 請求先担当者名
-                Dim strTokToken As String = String.Empty
+                Dim strTokTanto As String = String.Empty
 
                 If ReportSetting.IsPrintTantoYaku Then
-                    strTokToken = stcTokRow.TokYakuNm
+                    strTokTanto = stcTokRow.TokYakuNm
                 End If
                 If ReportSetting.IsPrintTanto Then
                     ' Title and contact name are joined by a space. If either is empty, the other
                     ' stands alone.
-                    If String.IsNullOrEmpty(strTokToken) Then
-                        strTokToken = stcTokRow.TokTanNm
+                    If String.IsNullOrEmpty(strTokTanto) Then
+                        strTokTanto = stcTokRow.TokTanNm
                     Else
                         If String.IsNullOrEmpty(stcTokRow.TokTanNm) = False Then
-                            strTokToken = strTokToken & " " & stcTokRow.TokTanNm
+                            strTokTanto = strTokTanto & " " & stcTokRow.TokTanNm
                         End If
                     End If
                 End If
@@ -91,12 +91,12 @@ Public Class RptAtenaDefA6Tate
                 ' Department lines and title/contact are joined by CrLf only when both are
                 ' non-empty, so no blank line is printed between them.
                 If String.IsNullOrEmpty(strTokBushoNm) Then
-                    strTokAtena = strTokToken
+                    strTokAtena = strTokTanto
                 Else
-                    If String.IsNullOrEmpty(strTokToken) Then
+                    If String.IsNullOrEmpty(strTokTanto) Then
                         strTokAtena = strTokBushoNm
                     Else
-                        strTokAtena = ReportTool.StringConnectCrLf(strTokBushoNm, strTokToken)
+                        strTokAtena = ReportTool.StringConnectCrLf(strTokBushoNm, strTokTanto)
                     End If
                 End If
 
@@ -129,18 +129,18 @@ Public Class RptAtenaDefA6Tate
                 Me.Fields("TokNm").Value = strTokNm
                 Me.Fields("TokAtena").Value = strTokAtena
 
-                Dim strartcd As String
+                Dim strBarCode As String
 
                 ' バーコードに設定する値を設定
-                strartcd = ReportTool.PostBarcode.ConvPostAddrNo(stcTokRow.TokYubin.ToString(), (stcTokRow.TokAddr1.ToString().Trim() & stcTokRow.TokAddr2.ToString().Trim()))
+                strBarCode = ReportTool.PostBarcode.ConvPostAddrNo(stcTokRow.TokYubin, (stcTokRow.TokAddr1.Trim() & stcTokRow.TokAddr2.Trim()))
 
                 '長さチェック(20桁以上は空値を設定)
-                If strartcd.Length > 20 Then
+                If strBarCode.Length > 20 Then
                     ' A converted value longer than 20 characters leaves the barcode blank rather
                     ' than printing it.
                     Me.Fields("BarCd").Value = ""
                 Else
-                    Me.Fields("BarCd").Value = strartcd
+                    Me.Fields("BarCd").Value = strBarCode
                 End If
 
                 '（自社職員）のとき、印字
@@ -189,10 +189,10 @@ Public Class RptAtenaDefA6Tate
                         Me.txtKitte2.Visible = False
 
                     Case KitteWakuKbn.Betuno
-                        txtKitte1.Text = CType(KitteWakuKbn.Betuno, ConstantItem).Name
+                        txtKitte1.Text = KitteWakuKbn.Betuno.Name
 
                     Case KitteWakuKbn.Kouno
-                        txtKitte1.Text = CType(KitteWakuKbn.Kouno, ConstantItem).Name
+                        txtKitte1.Text = KitteWakuKbn.Kouno.Name
                 End Select
 
                 '料金別納 or 工入
