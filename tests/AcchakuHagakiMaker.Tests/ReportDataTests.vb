@@ -58,8 +58,7 @@ Public Class ReportDataTests
         user.RelationTok.TokNm1.SelectField = 5
         Using frm As New FrmNaviRelation
             frm.Show()
-            Dim cmdNext As Object = frm.Controls.Find("cmdNext", True)(0)
-            Assert.Equal("得意先名１の関連付けを行って下さい。", MessageBoxes.MessageOf(Sub() GetType(FrmNaviRelation).GetMethod("IsInputErr", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {cmdNext})))
+            Assert.Equal("得意先名１の関連付けを行って下さい。", NextCheckMessageOf(frm))
         End Using
     End Sub
 

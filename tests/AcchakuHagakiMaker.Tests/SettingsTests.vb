@@ -25,17 +25,18 @@ Friend Module MessageBoxes
         Return text
     End Function
 
-End Module
-
-Public Class SettingsTests
-
-    Private Shared Function MessageOf(ByVal action As Func(Of Boolean)) As String
+    ''' <summary>Runs the form's Next check, its IsInputErr given cmdNext, and returns the message it shows.</summary>
+    Friend Function NextCheckMessageOf(ByVal frm As Form) As String
         Dim isErr As Boolean
-        Dim text As String = MessageBoxes.MessageOf(Sub() isErr = action())
+        Dim text As String = MessageOf(Sub() isErr = CBool(frm.GetType.GetMethod("IsInputErr", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {frm.Controls.Find("cmdNext", True)(0)})))
         ' IsInputErr answers True exactly when it has shown a message.
         Assert.Equal(text IsNot Nothing, isErr)
         Return text
     End Function
+
+End Module
+
+Public Class SettingsTests
 
     <Fact>
     Public Sub SettingsNextChecksTheImagePaths()
@@ -51,21 +52,20 @@ Public Class SettingsTests
         Using frm As New FrmNaviSetting
             frm.Show()
             Dim find As Func(Of String, Control) = Function(name) frm.Controls.Find(name, True)(0)
-            Dim isInputErr As Func(Of Boolean) = Function() CBool(GetType(FrmNaviSetting).GetMethod("IsInputErr", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {find("cmdNext")}))
             ' The sender's image is checked only when it is chosen.
-            Assert.Null(MessageOf(isInputErr))
+            Assert.Null(NextCheckMessageOf(frm))
             CType(find("rdoJishaImage"), RadioButton).Checked = True
-            Assert.Equal("自社欄画像を選択して下さい。", MessageOf(isInputErr))
+            Assert.Equal("自社欄画像を選択して下さい。", NextCheckMessageOf(frm))
             find("txtImageJishaPath").Text = IO.Path.ChangeExtension(png, ".txt")
-            Assert.Equal("ファイルの種類が異なります。", MessageOf(isInputErr))
+            Assert.Equal("ファイルの種類が異なります。", NextCheckMessageOf(frm))
             find("txtImageJishaPath").Text = png & ".png"
-            Assert.Equal("自社欄画像ファイルが存在しません。", MessageOf(isInputErr))
+            Assert.Equal("自社欄画像ファイルが存在しません。", NextCheckMessageOf(frm))
             find("txtImageJishaPath").Text = png
             ' The back-of-address image may be a document as well as a picture.
             find("txtImageSecretPath").Text = IO.Path.ChangeExtension(png, ".pdf")
-            Assert.Equal("宛名裏面画像ファイルが存在しません。", MessageOf(isInputErr))
+            Assert.Equal("宛名裏面画像ファイルが存在しません。", NextCheckMessageOf(frm))
             find("txtImageSecretPath").Text = ""
-            Assert.Null(MessageOf(isInputErr))
+            Assert.Null(NextCheckMessageOf(frm))
         End Using
     End Sub
 
